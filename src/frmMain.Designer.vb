@@ -409,6 +409,7 @@ Partial Class frmMain
         '
         'Timer1
         '
+        Me.Timer1.Enabled = True
         Me.Timer1.Interval = 500
         '
         'txtOutput
@@ -446,6 +447,7 @@ Partial Class frmMain
         Me.txtBatch.Size = New System.Drawing.Size(1, 1)
         Me.txtBatch.TabIndex = 34
         Me.txtBatch.Text = ""
+        Me.txtBatch.WordWrap = False
         '
         'lblCompile
         '
