@@ -23,17 +23,13 @@ Public Class FrmMainTests
     End Function
 
     <Fact>
-    Public Sub ModelPathListsItsQCFilesAndIgnoresAPartlyTypedPath()
+    Public Sub TypedFoldersListTheirQCAndTgaFilesWhileAPartlyTypedPathIsIgnored()
         form.txtModelSRCPath.Text = folder & "-partly"
         form.txtModelSRCPath.Text = folder
-        Assert.Equal({"barrel.qc", "crate.qc"}, Listed(form.fileQCSMD))
-        Assert.Equal(folder, ModelSRCPath)
-    End Sub
-
-    <Fact>
-    Public Sub MaterialPathListsItsTgaFiles()
         form.txtMaterialSRCPath.Text = folder
+        Assert.Equal({"barrel.qc", "crate.qc"}, Listed(form.fileQCSMD))
         Assert.Equal({"floor.tga", "wall.tga"}, Listed(form.fileTexture))
+        Assert.Equal(folder, ModelSRCPath)
         Assert.Equal(folder, MaterialSRCPath)
     End Sub
 
