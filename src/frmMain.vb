@@ -22,18 +22,30 @@ Public Class frmMain
 
         key = Registry.LocalMachine.OpenSubKey("SYSTEM\SDKGUI\ModelSRCPath")
         ' The second argument is the fallback, so a missing value leaves the field as it was.
-        ModelSRCPath = Registry.LocalMachine.GetValue("ModelSRCPath", ModelSRCPath)
+        If Not key Is Nothing Then
+            ModelSRCPath = key.GetValue("ModelSRCPath", ModelSRCPath)
+            key.Close()
+        End If
         txtModelSRCPath.Text = ModelSRCPath
 
         key = Registry.LocalMachine.OpenSubKey("SYSTEM\SDKGUI\ModPath")
-        ModPath = Registry.LocalMachine.GetValue("ModPath", ModPath)
+        If Not key Is Nothing Then
+            ModPath = key.GetValue("ModPath", ModPath)
+            key.Close()
+        End If
 
         key = Registry.LocalMachine.OpenSubKey("SYSTEM\SDKGUI\MaterialSRCPath")
-        MaterialSRCPath = Registry.LocalMachine.GetValue("MaterialSRCPath", MaterialSRCPath)
+        If Not key Is Nothing Then
+            MaterialSRCPath = key.GetValue("MaterialSRCPath", MaterialSRCPath)
+            key.Close()
+        End If
         txtMaterialSRCPath.Text = MaterialSRCPath
 
         key = Registry.LocalMachine.OpenSubKey("SYSTEM\SDKGUI\SourceSDKPath")
-        SourceSDKPath = Registry.LocalMachine.GetValue("SourceSDKPath", SourceSDKPath)
+        If Not key Is Nothing Then
+            SourceSDKPath = key.GetValue("SourceSDKPath", SourceSDKPath)
+            key.Close()
+        End If
         txtSourceSDK.Text = "Source SDK Path: " + SourceSDKPath
     End Sub
 
@@ -49,7 +61,8 @@ Public Class frmMain
 
             key = Registry.LocalMachine.CreateSubKey("SYSTEM\SDKGUI\ModelSRCPath")
             ' Stored so frmMain_Load restores it on the next start.
-            Registry.LocalMachine.SetValue("ModelSRCPath", ModelSRCPath)
+            key.SetValue("ModelSRCPath", ModelSRCPath)
+            key.Close()
         End If
     End Sub
 
@@ -64,7 +77,8 @@ Public Class frmMain
             TextBox1.Text = MaterialSRCPath
 
             key = Registry.LocalMachine.CreateSubKey("SYSTEM\SDKGUI\MaterialSRCPath")
-            Registry.LocalMachine.SetValue("MaterialSRCPath", MaterialSRCPath)
+            key.SetValue("MaterialSRCPath", MaterialSRCPath)
+            key.Close()
         End If
     End Sub
 
@@ -110,12 +124,13 @@ Public Class frmMain
         Dim key As RegistryKey
         On Error Resume Next
         FBD1.RootFolder = Environment.SpecialFolder.MyComputer
-        FBD1.RootFolder = SourceSDKPath
+        FBD1.SelectedPath = SourceSDKPath
 
         If FBD1.ShowDialog = Windows.Forms.DialogResult.OK Then
             SourceSDKPath = FBD1.SelectedPath
             key = Registry.LocalMachine.CreateSubKey("SYSTEM\SDKGUI\SourceSDKPath")
-            Registry.LocalMachine.SetValue("SourceSDKPath", SourceSDKPath)
+            key.SetValue("SourceSDKPath", SourceSDKPath)
+            key.Close()
 
             txtSourceSDK.Text = SourceSDKPath
         End If
@@ -211,7 +226,7 @@ Public Class frmMain
             Next
             ' Each click rebuilds the whole batch and overwrites the file at this fixed path, so
             ' only the latest selection is ever run.
-            txtBatch.SaveFile("c:\compile.bat", RichTextBoxStreamType.PlainText)
+            txtBatch.SaveFile(IO.Path.GetTempPath() + "compile.bat", RichTextBoxStreamType.PlainText)
             Dim myProcessStartInfo As ProcessStartInfo
 
             myProcessStartInfo = New ProcessStartInfo
@@ -221,7 +236,7 @@ Public Class frmMain
             Try
 
                 myProcess = New System.Diagnostics.Process()
-                myProcess.StartInfo.FileName() = "c:\compile.bat"
+                myProcess.StartInfo.FileName() = IO.Path.GetTempPath() + "compile.bat"
                 myProcess.StartInfo.CreateNoWindow = True
                 myProcess.StartInfo.Arguments = vbNullString
                 myProcess.StartInfo.RedirectStandardOutput = True
@@ -237,6 +252,7 @@ Public Class frmMain
                 Application.DoEvents()
 
             Catch ex As Exception
+                txtOutput.Text = txtOutput.Text + vbNewLine + ex.Message
 
             Finally
 
@@ -289,7 +305,8 @@ Public Class frmMain
             ModPath = FBD1.SelectedPath
             TextBox2.Text = ModPath
             key = Registry.LocalMachine.CreateSubKey("SYSTEM\SDKGUI\ModPath")
-            Registry.LocalMachine.SetValue("ModPath", ModPath)
+            key.SetValue("ModPath", ModPath)
+            key.Close()
         End If
     End Sub
 

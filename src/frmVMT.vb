@@ -42,7 +42,7 @@ Public Class frmVMT
 
     Private Sub frmVMT_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
         ' Nothing compares equal to an empty string, so this skips only when no file was opened.
-        ' It overwrites the last opened path without asking, not the path chosen under Save.
+        ' It writes to the file last opened, or last chosen under Save.
         If OpenFile1.FileName <> Nothing Then
             txtVMTFile.SaveFile(OpenFile1.FileName, RichTextBoxStreamType.PlainText)
         End If
@@ -64,9 +64,11 @@ Public Class frmVMT
         If savefile1.ShowDialog() = DialogResult.OK Then
             If Strings.Right(savefile1.FileName, 4) = ".VMT" Then
                 txtVMTFile.SaveFile(savefile1.FileName, RichTextBoxStreamType.PlainText)
+                OpenFile1.FileName = savefile1.FileName
                 Me.Text = "VMT File Editor (" & savefile1.FileName & ")"
             Else
                 txtVMTFile.SaveFile(savefile1.FileName, RichTextBoxStreamType.PlainText)
+                OpenFile1.FileName = savefile1.FileName
                 Me.Text = "VMT File Editor (" & savefile1.FileName & ")"
             End If
         End If

@@ -22,6 +22,20 @@ Public Class FrmMainTests
         Return list.Items.Cast(Of String)().ToArray()
     End Function
 
+    ' Runs action while a timer answers each dialog that it opens: name goes into the file name box, if
+    ' one is given, and the button with the given text is pressed.
+    Private Shared Sub Answering(ByVal button As String, ByVal name As String, ByVal action As Action)
+        Dim answer As New Timer With {.Interval = 100, .Enabled = True}
+        AddHandler answer.Tick, Sub()
+                                    For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
+                                        If name IsNot Nothing Then dialog.Controls.OfType(Of ComboBox)().First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = name
+                                        dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
+                                    Next
+                                End Sub
+        action()
+        answer.Dispose()
+    End Sub
+
     <Fact>
     Public Sub TypedFoldersListTheirQCAndTgaFilesWhileAPartlyTypedPathIsIgnored()
         form.txtModelSRCPath.Text = folder & "-partly"
@@ -31,6 +45,21 @@ Public Class FrmMainTests
         Assert.Equal({"floor.tga", "wall.tga"}, Listed(form.fileTexture))
         Assert.Equal(folder, ModelSRCPath)
         Assert.Equal(folder, MaterialSRCPath)
+    End Sub
+
+    <Fact>
+    Public Sub ChosenFolderIsStoredInItsKeyAndRestoredOnTheNextStart()
+        Dim before As Object = Registry.LocalMachine.CreateSubKey("SYSTEM\SDKGUI\ModelSRCPath").GetValue("ModelSRCPath")
+        form.FBD1.SelectedPath = folder
+        Answering("OK", Nothing, AddressOf form.cmdModelSRCPath.PerformClick)
+        Dim stored As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\SDKGUI\ModelSRCPath", True)
+        Assert.Equal(folder, stored.GetValue("ModelSRCPath"))
+        ModelSRCPath = Nothing
+        Using restarted As New frmMain
+            restarted.Show()
+            Assert.Equal(folder, restarted.txtModelSRCPath.Text)
+        End Using
+        If before Is Nothing Then stored.DeleteValue("ModelSRCPath") Else stored.SetValue("ModelSRCPath", before)
     End Sub
 
     <Fact>
@@ -70,18 +99,18 @@ Public Class FrmMainTests
     <Fact>
     Public Sub CompileTextureWritesOneVtexLinePerSelectedTexture()
         SourceSDKPath = "C:\sdk"
-        Directory.CreateDirectory("c:") ' where Mono puts c:\compile.bat
+        Dim batch As String = Path.GetTempPath() + "compile.bat"
         form.txtMaterialSRCPath.Text = folder
         form.fileTexture.SetSelected(0, True)
         form.fileTexture.SetSelected(1, True)
         form.Button1.PerformClick()
         Dim vtex As String = """C:\sdk\bin\vtex.exe"" -nopause -mkdir "
         Assert.Equal({"echo off", "cls", vtex & """" & folder & "\floor.tga""", "echo .", vtex & """" & folder & "\wall.tga""", "echo ."},
-                     File.ReadAllLines("c:\compile.bat"))
+                     File.ReadAllLines(batch))
         form.checkVMT.Checked = True
         form.Button1.PerformClick()
         Assert.Equal({vtex & "-shader vertexlitgeneric """ & folder & "\floor.tga""", vtex & "-shader vertexlitgeneric """ & folder & "\wall.tga"""},
-                     File.ReadAllLines("c:\compile.bat").Where(Function(line) line.Contains("vtex")))
+                     File.ReadAllLines(batch).Where(Function(line) line.Contains("vtex")))
     End Sub
 
     <Fact>
@@ -103,4 +132,30 @@ Public Class FrmMainTests
         Assert.Equal("TextBox4", form.TextBox4.Text)
         Assert.Equal("", form.txtBatch.Text)
     End Sub
+
+    <Fact>
+    Public Sub VMTEditorWritesEditsBackToTheFileLastOpenedOrSaved()
+        Dim wall As String = Path.Combine(folder, "wall.vmt"), copy As String = Path.Combine(folder, "copy.vmt")
+        File.WriteAllText(wall, """VertexLitGeneric""")
+        Using editor As New VMTEditor
+            Answering("Open", wall, AddressOf editor.Show)
+            Assert.Equal("""VertexLitGeneric""", editor.txtVMTFile.Text)
+            editor.txtVMTFile.Text = "edited"
+            editor.Deactivating()
+            Answering("Save", copy, AddressOf editor.MenuItem3.PerformClick)
+            editor.txtVMTFile.Text = "edited again"
+            editor.Deactivating()
+        End Using
+        Assert.Equal("edited", File.ReadAllText(wall).Trim())
+        Assert.Equal("edited again", File.ReadAllText(copy).Trim())
+    End Sub
+
+    ' Stands in for the window manager, which raises Deactivate when another window is picked.
+    Private Class VMTEditor
+        Inherits frmVMT
+
+        Public Sub Deactivating()
+            OnDeactivate(EventArgs.Empty)
+        End Sub
+    End Class
 End Class
