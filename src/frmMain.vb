@@ -227,16 +227,12 @@ Public Class frmMain
             ' Each click rebuilds the whole batch and overwrites the file at this fixed path, so
             ' only the latest selection is ever run.
             txtBatch.SaveFile(IO.Path.GetTempPath() + "compile.bat", RichTextBoxStreamType.PlainText)
-            Dim myProcessStartInfo As ProcessStartInfo
-
-            myProcessStartInfo = New ProcessStartInfo
-
             Dim myProcess As System.Diagnostics.Process
 
             Try
 
                 myProcess = New System.Diagnostics.Process()
-                myProcess.StartInfo.FileName() = IO.Path.GetTempPath() + "compile.bat"
+                myProcess.StartInfo.FileName = IO.Path.GetTempPath() + "compile.bat"
                 myProcess.StartInfo.CreateNoWindow = True
                 myProcess.StartInfo.Arguments = vbNullString
                 myProcess.StartInfo.RedirectStandardOutput = True
