@@ -36,9 +36,8 @@ Module Vars
     '**************************************************************
     Public Function GetAllSettings(ByVal AppName As String, ByVal Section As String) _
             As String(,)
-        ' Never assigned, so callers get Nothing and must check before indexing key/setting pairs.
-        Dim m As String(,)
-        Return m
+        ' Callers get Nothing and must check before indexing key/setting pairs.
+        Return Nothing
     End Function
 
     '**************************************************************
@@ -52,8 +51,7 @@ Module Vars
             ByVal Key As String) As String
         ' Returns Nothing, which VB string comparison treats as an empty string, so a check
         ' against "" still matches.
-        Dim m As String
-        Return m
+        Return Nothing
     End Function
 
     '**************************************************************
